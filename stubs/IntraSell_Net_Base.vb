@@ -32,7 +32,12 @@ Namespace IntraSell_Net_Base
         ''' <summary>Puts the close button, and the export button on a form with an exportable grid,
         ''' at the top right, above the form's own controls.</summary>
         Protected Overrides Sub OnLoad(e As EventArgs)
+            ' Under Mono a grid turns its new-row placeholder into a pending row when the first rows
+            ' arrive, so the grids take no new rows while the form loads its data.
+            Dim grids = AlleGrids(Me).Where(Function(g) g.AllowUserToAddRows).ToList()
+            grids.ForEach(Sub(g) g.AllowUserToAddRows = False)
             MyBase.OnLoad(e)
+            grids.ForEach(Sub(g) g.AllowUserToAddRows = True)
             ButtonExport.Visible = TypeOf Me Is InterfaceExportableGrid
             For Each b In {ButtonSchliessen, ButtonExport}
                 b.Anchor = AnchorStyles.Top Or AnchorStyles.Right
@@ -41,6 +46,10 @@ Namespace IntraSell_Net_Base
             ButtonSchliessen.Location = New Point(ClientSize.Width - ButtonSchliessen.Width - 6, 7)
             ButtonExport.Location = New Point(ButtonSchliessen.Left - ButtonExport.Width - 6, 7)
         End Sub
+
+        Private Shared Function AlleGrids(parent As Control) As IEnumerable(Of DataGridView)
+            Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) If(TypeOf c Is DataGridView, {CType(c, DataGridView)}, AlleGrids(c)))
+        End Function
 
         Public Sub StyleForm()
             TopPanel.BackColor = Color.LightSteelBlue
