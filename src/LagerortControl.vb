@@ -25,7 +25,7 @@ Public Class LagerortControl
         End Get
         Set(value As Integer)
             _lagerNr = value
-            If LagerortComboBox.DataSource IsNot Nothing Then LagerortComboBox.SelectedValue = Math.Max(value, 0)
+            If LagerortComboBox.DataSource IsNot Nothing Then LagerortComboBox.SelectedValue = If(value > 0, value, -1)
         End Set
     End Property
 
@@ -33,7 +33,7 @@ Public Class LagerortControl
         If DesignMode Then Exit Sub
         Dim orte As DataTable = OpenRecordsetInMemory("select LagerNr, LagerOrt from `grartikel-lagerort` order by LagerOrt")
         orte.Rows.InsertAt(orte.NewRow(), 0)
-        orte.Rows(0)("LagerNr") = 0
+        orte.Rows(0)("LagerNr") = -1
         LagerortComboBox.DisplayMember = "LagerOrt"
         LagerortComboBox.ValueMember = "LagerNr"
         LagerortComboBox.DataSource = orte

@@ -65,6 +65,7 @@ Namespace IntraSell_Net
         ''' <summary>Takes the text as article number, EAN, barcode or serial number, in that order.</summary>
         Private Sub Eingabe()
             Dim text = TextBoxEingabe.Text.Trim()
+            If text = "" Then _artNr = 0
             If text = "" OrElse text = CStr(_artNr) Then Exit Sub
             Dim gefunden As Object = Nothing
             If IsNumeric(text) Then gefunden = FirstRow(Command("select ArtNr from grartikel where ArtNr=@p0", text))
@@ -220,7 +221,7 @@ Namespace IntraSell_Net
 
         Private Sub ZeigeListe(titel As String, daten As Object)
             Dim fenster As New Form With {.Text = titel, .Size = New Size(900, 500)}
-            fenster.Controls.Add(New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .DataSource = daten})
+            fenster.Controls.Add(New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .DataSource = daten})
             fenster.Show()
         End Sub
     End Module
