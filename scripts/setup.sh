@@ -11,6 +11,13 @@ if ! command -v mono >/dev/null || ! command -v Xvfb >/dev/null || ! command -v 
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete libgdiplus xvfb mariadb-server >/dev/null
 fi
 
+# Table names as the program writes them, in any case (as on Windows).
+conf=/etc/mysql/mariadb.conf.d/99-intrasell.cnf
+if [ ! -f "$conf" ]; then
+  printf '[mysqld]\nlower_case_table_names=1\n' > "$conf"
+  service mariadb stop >/dev/null 2>&1 || true
+fi
+
 if ! mysqladmin ping --silent >/dev/null 2>&1; then
   service mariadb start >/dev/null || (mysqld_safe >/dev/null 2>&1 &)
   for _ in $(seq 1 30); do mysqladmin ping --silent >/dev/null 2>&1 && break; sleep 1; done

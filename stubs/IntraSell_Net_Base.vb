@@ -29,15 +29,30 @@ Namespace IntraSell_Net_Base
             Controls.Add(ButtonSchliessen)
         End Sub
 
-        ''' <summary>Puts the close button, and the export button on a form with an exportable grid,
-        ''' at the top right, above the form's own controls.</summary>
+        ''' <summary>Loads the form and puts the close button, and the export button on a form with an
+        ''' exportable grid, at the top right, above the form's own controls.</summary>
         Protected Overrides Sub OnLoad(e As EventArgs)
-            ' Under Mono a grid turns its new-row placeholder into a pending row when the first rows
-            ' arrive, so the grids take no new rows while the form loads its data.
-            Dim grids = AlleGrids(Me).Where(Function(g) g.AllowUserToAddRows).ToList()
-            grids.ForEach(Sub(g) g.AllowUserToAddRows = False)
+            ' Under Mono a grid that offers a new row turns it into a pending row when rows arrive, and
+            ' fails when a row is added in code: here rows are added with the navigator's + button.
+            For Each grid In Alle(Me).OfType(Of DataGridView)()
+                grid.AllowUserToAddRows = False
+            Next
             MyBase.OnLoad(e)
-            grids.ForEach(Sub(g) g.AllowUserToAddRows = True)
+            Dim source = ParentBindingNavigator.BindingSource
+            If source IsNot Nothing Then
+                ' Under Mono an edit that ends (AddNew, EndEdit) does not first take what was typed into the
+                ' bound text boxes, as .NET does: here typing goes into the current row at once.
+                For Each box In Alle(Me).OfType(Of TextBoxBase)()
+                    For Each binding In box.DataBindings.Cast(Of Binding)().Where(Function(b) b.DataSource Is source)
+                        AddHandler box.TextChanged, Sub() If box.Focused Then Uebernehmen(binding, source)
+                    Next
+                Next
+                ' Under Mono a BindingSource stays where it was after AddNew; as on .NET, the new row becomes current.
+                AddHandler source.ListChanged, Sub(sender, args)
+                                                   If args.ListChangedType = ListChangedType.ItemAdded AndAlso TypeOf source(args.NewIndex) Is DataRowView _
+                                                      AndAlso CType(source(args.NewIndex), DataRowView).IsNew Then source.Position = args.NewIndex
+                                               End Sub
+            End If
             ButtonExport.Visible = TypeOf Me Is InterfaceExportableGrid
             For Each b In {ButtonSchliessen, ButtonExport}
                 b.Anchor = AnchorStyles.Top Or AnchorStyles.Right
@@ -47,8 +62,22 @@ Namespace IntraSell_Net_Base
             ButtonExport.Location = New Point(ButtonSchliessen.Left - ButtonExport.Width - 6, 7)
         End Sub
 
-        Private Shared Function AlleGrids(parent As Control) As IEnumerable(Of DataGridView)
-            Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) If(TypeOf c Is DataGridView, {CType(c, DataGridView)}, AlleGrids(c)))
+        ''' <summary>What the user typed into a bound text box, into the current row: empty as DBNull,
+        ''' and nothing while it is no valid value yet.</summary>
+        Private Shared Sub Uebernehmen(binding As Binding, source As BindingSource)
+            If source.Current Is Nothing Then Exit Sub
+            Try
+                If binding.Control.Text = "" Then
+                    CType(source.Current, DataRowView)(binding.BindingMemberInfo.BindingField) = DBNull.Value
+                Else
+                    binding.WriteValue()
+                End If
+            Catch ex As Exception When TypeOf ex Is ArgumentException OrElse TypeOf ex Is FormatException
+            End Try
+        End Sub
+
+        Private Shared Function Alle(parent As Control) As IEnumerable(Of Control)
+            Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Alle(c)))
         End Function
 
         Public Sub StyleForm()

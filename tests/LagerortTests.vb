@@ -15,12 +15,12 @@ Public Class LagerortTests
                    form.Show()
                    Dim grid = form.Grartikel_einheitenDataGridView
                    For Each name In {"Halle", "Keller"}
-                       grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells(1)
+                       form.ParentBindingNavigator.AddNewItem.PerformClick()
+                       grid.CurrentCell = grid.Rows(form.GrartikellagerortBindingSource.Position).Cells(1)
                        grid.BeginEdit(True)
                        grid.EditingControl.Text = name
                        grid.EndEdit()
                    Next
-                   grid.CurrentCell = grid.Rows(0).Cells(1)
                    Speichern(form)
                    form.GrartikellagerortBindingSource.Position = 0
                    CType(form.GrartikellagerortBindingSource.Current, DataRowView)("LagerOrt") = "Halle Nord"
@@ -30,7 +30,7 @@ Public Class LagerortTests
                    gespeichert = Db.Tabelle("select LagerNr, LagerOrt from `grartikel-lagerort`")
                    Dim wieder As New Lagerort
                    wieder.Show()
-                   wiedergeoeffnet = wieder.Grartikel_einheitenDataGridView.Rows.Count - 1
+                   wiedergeoeffnet = wieder.Grartikel_einheitenDataGridView.Rows.Count
                End Sub)
 
         Assert.Empty(Ui.Dialoge)
