@@ -14,7 +14,6 @@ Public Class LagerBewegung
     Public Sub New()
         Text = "Lagerbewegungen"
         ClientSize = New Size(1008, 600)
-        LagerDataGridView.DataSource = LagerBindingSource
         Controls.Add(LagerDataGridView)
         LagerDataGridView.BringToFront()
     End Sub
@@ -23,6 +22,7 @@ Public Class LagerBewegung
         Try
             ParentBindingNavigator.BindingSource = LagerBindingSource
             LagerBindingSource.DataSource = OpenRecordsetInMemory("select * from lager order by Datum desc, Id desc")
+            LagerDataGridView.DataSource = LagerBindingSource
         Catch ex As Exception
             HandleAppError(ex, Nothing, False)
         End Try
