@@ -20,7 +20,8 @@ Public Class LagerBewegung
 
     Private Sub LagerBewegung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            ParentBindingNavigator.BindingSource = LagerBindingSource
+            ' A read-only list, so the inherited navigator is hidden.
+            ParentBindingNavigator.Visible = False
             LagerBindingSource.DataSource = OpenRecordsetInMemory("select * from lager order by Datum desc, Id desc")
             LagerDataGridView.DataSource = LagerBindingSource
         Catch ex As Exception

@@ -116,9 +116,7 @@ Namespace IntraSell_Net
         Protected Overrides Sub OnLoad(e As EventArgs)
             MyBase.OnLoad(e)
             If DesignMode Then Exit Sub
-            ArtKatNrComboBox.DataSource = Auswahlliste("select ArtKatNr, Name from `grartikel-kategorien` order by Name")
-            ArtKatNrComboBox.DisplayMember = "Name"
-            ArtKatNrComboBox.ValueMember = "ArtKatNr"
+            Auswahl(ArtKatNrComboBox, "select ArtKatNr, Name from `grartikel-kategorien` order by Name")
         End Sub
     End Class
 
@@ -153,9 +151,7 @@ Namespace IntraSell_Net
         Protected Overrides Sub OnLoad(e As EventArgs)
             MyBase.OnLoad(e)
             If DesignMode Then Exit Sub
-            ComboBoxLieferant.DataSource = Auswahlliste("select IDNR, Name from lieferanten order by Name")
-            ComboBoxLieferant.DisplayMember = "Name"
-            ComboBoxLieferant.ValueMember = "IDNR"
+            Auswahl(ComboBoxLieferant, "select IDNR, Name from lieferanten order by Name")
             IDNR = _idnr
         End Sub
 
@@ -194,14 +190,16 @@ Namespace IntraSell_Net
             Return If(preis Is Nothing OrElse IsDBNull(preis), 0, CDbl(preis))
         End Function
 
-        ''' <summary>A choice list with an empty first entry (0) for none.</summary>
-        Friend Function Auswahlliste(sql As String) As DataTable
+        ''' <summary>Fills the combo box with the rows (value, name) and an empty first entry (0) for none.</summary>
+        Friend Sub Auswahl(combo As ComboBox, sql As String)
             Dim table = OpenRecordsetInMemory(sql)
             Dim leer = table.NewRow()
             leer(0) = 0
             table.Rows.InsertAt(leer, 0)
-            Return table
-        End Function
+            combo.DisplayMember = table.Columns(1).ColumnName
+            combo.ValueMember = table.Columns(0).ColumnName
+            combo.DataSource = table
+        End Sub
     End Module
 
     ''' <summary>The host renders reports; here each opens a plain window with a grid of its rows.</summary>

@@ -49,20 +49,13 @@ Public Class BuchenTests
     Public Sub MitBarcodesErhaltenZeilenOhneSeriennummerEineUndJederVorgangWirdGedruckt()
         Db.Exec("insert into lagerlagerbuchung (Vorgangstyp, Vorgangsnummer, Datum, Seriennr, ArtNr, Stk, LagerOrt) values " &
                 "('LE', 5, now(), null, 2, 2, 1), ('LA', 9, now(), '', 2, 1, 1), ('LE', 5, now(), 'X1', 1, 1, 1)")
-        Dim befehle As New List(Of IntraSellCommand)
-        Dim mitschreiben As ModuleCommands.CommandRequestEventHandler = Sub(cmd) befehle.Add(cmd)
-        AddHandler ModuleCommands.CommandRequest, mitschreiben
         ModuleCommandListener.Init()
-        Try
-            Ui.Run(Sub()
-                       Dim form As New Lagerbuchung
-                       form.Show()
-                       form.cbDruckeBarcode.Checked = True
-                       form.EinbuchenButton.PerformClick()
-                   End Sub)
-        Finally
-            RemoveHandler ModuleCommands.CommandRequest, mitschreiben
-        End Try
+        Dim befehle = Ui.Befehle(Sub()
+                                     Dim form As New Lagerbuchung
+                                     form.Show()
+                                     form.cbDruckeBarcode.Checked = True
+                                     form.EinbuchenButton.PerformClick()
+                                 End Sub)
 
         Dim nummern = Db.Tabelle("select Seriennr from lager order by Id").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToList()
         Assert.Matches("^LB\d{8}$", nummern(0))

@@ -97,6 +97,19 @@ Friend Module Ui
         raise.Invoke(box, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
+    ''' <summary>The commands raised while the steps run.</summary>
+    Public Function Befehle(schritte As Action) As List(Of IntraSellCommand)
+        Dim liste As New List(Of IntraSellCommand)
+        Dim mitschreiben As ModuleCommands.CommandRequestEventHandler = Sub(cmd) liste.Add(cmd)
+        AddHandler ModuleCommands.CommandRequest, mitschreiben
+        Try
+            Run(schritte)
+        Finally
+            RemoveHandler ModuleCommands.CommandRequest, mitschreiben
+        End Try
+        Return liste
+    End Function
+
     Public Function Log() As String
         Dim datei = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "IntraSell.log")
         Return If(File.Exists(datei), File.ReadAllText(datei), "")

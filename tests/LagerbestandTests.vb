@@ -75,23 +75,16 @@ Public Class LagerbestandTests
 
     <Fact>
     Public Sub DoppelklickAufZeilenkopfFordertArtikelmaskeMitDerenArtNrAn()
-        Dim befehle As New List(Of IntraSellCommand)
-        Dim mitschreiben As ModuleCommands.CommandRequestEventHandler = Sub(cmd) befehle.Add(cmd)
-        AddHandler ModuleCommands.CommandRequest, mitschreiben
         ModuleCommandListener.Init()
-        Try
-            Ui.Run(Sub()
-                       Dim form As New Lagerbestand
-                       form.Show()
-                       Dim grid = form.OfAdressenlisteDataGridView
-                       grid.ClearSelection()
-                       grid.Rows(1).Selected = True
-                       Dim doppelklick = GetType(DataGridView).GetMethod("OnRowHeaderMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic)
-                       doppelklick.Invoke(grid, {New DataGridViewCellMouseEventArgs(-1, 1, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
-                   End Sub)
-        Finally
-            RemoveHandler ModuleCommands.CommandRequest, mitschreiben
-        End Try
+        Dim befehle = Ui.Befehle(Sub()
+                                     Dim form As New Lagerbestand
+                                     form.Show()
+                                     Dim grid = form.OfAdressenlisteDataGridView
+                                     grid.ClearSelection()
+                                     grid.Rows(1).Selected = True
+                                     Dim doppelklick = GetType(DataGridView).GetMethod("OnRowHeaderMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                     doppelklick.Invoke(grid, {New DataGridViewCellMouseEventArgs(-1, 1, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
+                                 End Sub)
 
         Dim befehl = Assert.IsType(Of IntraSellOeffneArtikelMaskeCommand)(Assert.Single(befehle))
         Assert.Equal(IntraSellCommands.oeffneArtikelStammdaten, befehl.command)
