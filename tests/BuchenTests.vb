@@ -32,15 +32,18 @@ Public Class BuchenTests
 
     <Fact>
     Public Sub LagerkostenBewegenKeinenBestandUndZaehlenAlsLagerkosten()
+        Dim felder As String = Nothing
         Ui.Run(Sub()
                    Dim form = LagerbuchungTests.Oeffnen(1, 2)
                    form.LagerkostenRadioButton.PerformClick()
+                   felder = form.Preis_NettoLabel.Text & " " & form.StkTextBox.Visible & " " & form.LieferantControl1.Visible
                    Ui.Eingeben(form.ArtikelControl1, "2")
                    LagerbuchungTests.Tippen(form.Preis_NettoTextBox, "40")
                    LagerbuchungTests.Speichern(form)
                    form.EinbuchenButton.PerformClick()
                End Sub)
 
+        Assert.Equal("Lagerkosten False False", felder)
         Assert.Equal(0.0, Bestand(2, "LagerBestand"))
         Assert.Equal(40.0, Bestand(2, "LagerKosten"))
     End Sub
