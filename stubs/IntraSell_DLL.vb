@@ -54,9 +54,7 @@ Namespace IntraSell_DLL
         End Function
 
         Public Function FirstRow(cmd As MySqlCommand) As Object
-            OpenConn()
-            cmd.Connection = conn
-            Return cmd.ExecuteScalar()
+            Return Verbunden(cmd).ExecuteScalar()
         End Function
 
         Public Function OpenRecordsetInMemory(sql As String) As DataTable
@@ -64,13 +62,18 @@ Namespace IntraSell_DLL
         End Function
 
         Friend Function ReadTable(cmd As MySqlCommand) As DataTable
-            OpenConn()
-            cmd.Connection = conn
             Dim table As New DataTable
-            Using adapter As New MySqlDataAdapter(cmd)
+            Using adapter As New MySqlDataAdapter(Verbunden(cmd))
                 adapter.Fill(table)
             End Using
             Return table
+        End Function
+
+        ''' <summary>The command on intrasell's connection, opened when closed.</summary>
+        Private Function Verbunden(cmd As MySqlCommand) As MySqlCommand
+            OpenConn()
+            cmd.Connection = conn
+            Return cmd
         End Function
 
         Friend Function Command(sql As String, ParamArray values() As Object) As MySqlCommand
