@@ -20,6 +20,7 @@ Namespace IntraSell_Net_Base
         Public ReadOnly ParentBindingNavigator As New BindingNavigator(True) With {.Dock = DockStyle.Fill}
         Private WithEvents SaveItem As New ToolStripButton("Speichern")
         Private ReadOnly TopPanel As New Panel With {.Dock = DockStyle.Top, .Height = 39}
+        Private bindungen As MonoBindungen
 
         Public Sub New()
             ParentBindingNavigator.Items.Add(SaveItem)
@@ -32,27 +33,9 @@ Namespace IntraSell_Net_Base
         ''' <summary>Loads the form and puts the close button, and the export button on a form with an
         ''' exportable grid, at the top right, above the form's own controls.</summary>
         Protected Overrides Sub OnLoad(e As EventArgs)
-            ' Under Mono a grid that offers a new row turns it into a pending row when rows arrive, and
-            ' fails when a row is added in code: here rows are added with the navigator's + button.
-            For Each grid In Alle(Me).OfType(Of DataGridView)()
-                grid.AllowUserToAddRows = False
-            Next
+            MonoBindungen.OhneNeueZeile(Me)
             MyBase.OnLoad(e)
-            Dim source = ParentBindingNavigator.BindingSource
-            If source IsNot Nothing Then
-                ' Under Mono an edit that ends (AddNew, EndEdit) does not first take what was typed into the
-                ' bound text boxes, as .NET does: here typing goes into the current row at once.
-                For Each box In Alle(Me).OfType(Of TextBoxBase)()
-                    For Each binding In box.DataBindings.Cast(Of Binding)().Where(Function(b) b.DataSource Is source)
-                        AddHandler box.TextChanged, Sub() If box.Focused Then Uebernehmen(binding, source)
-                    Next
-                Next
-                ' Under Mono a BindingSource stays where it was after AddNew; as on .NET, the new row becomes current.
-                AddHandler source.ListChanged, Sub(sender, args)
-                                                   If args.ListChangedType = ListChangedType.ItemAdded AndAlso TypeOf source(args.NewIndex) Is DataRowView _
-                                                      AndAlso CType(source(args.NewIndex), DataRowView).IsNew Then source.Position = args.NewIndex
-                                               End Sub
-            End If
+            If ParentBindingNavigator.BindingSource IsNot Nothing Then bindungen = New MonoBindungen(Me, ParentBindingNavigator.BindingSource)
             ButtonExport.Visible = TypeOf Me Is InterfaceExportableGrid
             For Each b In {ButtonSchliessen, ButtonExport}
                 b.Anchor = AnchorStyles.Top Or AnchorStyles.Right
@@ -61,24 +44,6 @@ Namespace IntraSell_Net_Base
             ButtonSchliessen.Location = New Point(ClientSize.Width - ButtonSchliessen.Width - 6, 7)
             ButtonExport.Location = New Point(ButtonSchliessen.Left - ButtonExport.Width - 6, 7)
         End Sub
-
-        ''' <summary>What the user typed into a bound text box, into the current row: empty as DBNull,
-        ''' and nothing while it is no valid value yet.</summary>
-        Private Shared Sub Uebernehmen(binding As Binding, source As BindingSource)
-            If source.Current Is Nothing Then Exit Sub
-            Try
-                If binding.Control.Text = "" Then
-                    CType(source.Current, DataRowView)(binding.BindingMemberInfo.BindingField) = DBNull.Value
-                Else
-                    binding.WriteValue()
-                End If
-            Catch ex As Exception When TypeOf ex Is ArgumentException OrElse TypeOf ex Is FormatException
-            End Try
-        End Sub
-
-        Private Shared Function Alle(parent As Control) As IEnumerable(Of Control)
-            Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Alle(c)))
-        End Function
 
         Public Sub StyleForm()
             TopPanel.BackColor = Color.LightSteelBlue
