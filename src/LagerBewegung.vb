@@ -8,7 +8,7 @@ Imports IntraSell_DLL
 Public Class LagerBewegung
     Inherits AbstractForm
 
-    Public WithEvents LagerDataGridView As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
+    Public ReadOnly LagerDataGridView As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
     Private ReadOnly LagerBindingSource As New BindingSource
 
     Public Sub New()
