@@ -33,7 +33,11 @@ Namespace IntraSell_Net_Base
                 ' Mono fails to put DBNull into a property of a value type, and with that stops showing the
                 ' current row in all controls; .NET puts the type's default.
                 Dim typ = TypeDescriptor.GetProperties(binding.Control)(binding.PropertyName).PropertyType
-                If typ.IsValueType Then binding.NullValue = Activator.CreateInstance(typ)
+                If Not typ.IsValueType Then Continue For
+                binding.NullValue = Activator.CreateInstance(typ)
+                ' As .NET takes a binding's NullValue back: as DBNull.
+                Dim ohneWert = binding
+                AddHandler binding.Parse, Sub(sender, args) If Equals(args.Value, ohneWert.NullValue) Then args.Value = DBNull.Value
             Next
             For Each binding In Bindungen().Where(Function(b) TypeOf b.Control Is TextBoxBase)
                 Dim box = binding.Control

@@ -44,6 +44,7 @@ Public Class LagerbuchungTests
                    Dim form = Oeffnen(2, 2)
                    Position(form, "1", "3")
                    Position(form, "2", "4")
+                   Tippen(form.SerienNrOriginal_TextBox, "")
                    Speichern(form)
                    knoepfe = form.EinbuchenButton.Enabled & "/" & form.ProtokollButton.Enabled
                End Sub)
