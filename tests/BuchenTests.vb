@@ -80,8 +80,7 @@ Public Class BuchenTests
                    Dim form As New Lagerbuchung
                    form.Show()
                    form.ProtokollButton.PerformClick()
-                   Dim grid = Ui.Alle(Ui.FensterMitTitel("ShowReportLagerBuchungsprotokoll")).OfType(Of DataGridView)().First()
-                   artikel = String.Join(",", grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("ArtNr").Value))
+                   artikel = Ui.BerichtArtikel("ShowReportLagerBuchungsprotokoll")
                End Sub)
 
         Assert.Empty(Ui.Dialoge)

@@ -81,21 +81,30 @@ Friend Module Ui
         Next
     End Sub
 
+    ''' <summary>Raises the control's event as the user's action does, through its On... method.</summary>
+    Public Sub Ausloesen(control As Control, methode As String, args As EventArgs)
+        control.GetType().GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {args})
+    End Sub
+
     ''' <summary>A choice by the user in the control's combo box.</summary>
     Public Sub Waehlen(control As Control, wert As Integer)
         Dim combo = Alle(control).OfType(Of ComboBox)().First()
         combo.SelectedValue = wert
-        Dim raise = GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic)
-        raise.Invoke(combo, {EventArgs.Empty})
+        Ausloesen(combo, "OnSelectionChangeCommitted", EventArgs.Empty)
     End Sub
 
     ''' <summary>Types the text into the control's text box and presses Enter.</summary>
     Public Sub Eingeben(control As Control, text As String)
         Dim box = Alle(control).OfType(Of TextBox)().First()
         box.Text = text
-        Dim raise = GetType(Control).GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic)
-        raise.Invoke(box, {New KeyEventArgs(Keys.Enter)})
+        Ausloesen(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
+
+    ''' <summary>The ArtNr of each row in the report window of that title.</summary>
+    Public Function BerichtArtikel(titel As String) As String
+        Dim grid = Alle(FensterMitTitel(titel)).OfType(Of DataGridView)().First()
+        Return String.Join(",", grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("ArtNr").Value))
+    End Function
 
     ''' <summary>The commands raised while the steps run.</summary>
     Public Function Befehle(schritte As Action) As List(Of IntraSellCommand)

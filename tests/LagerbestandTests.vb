@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class LagerbestandTests
     Inherits DatenbankTest
 
@@ -65,8 +63,7 @@ Public Class LagerbestandTests
                    Ui.Waehlen(form.LagerortControl1, 2)
                    form.FilterButton.PerformClick()
                    form.btnReportInventurliste.PerformClick()
-                   Dim grid = Ui.Alle(Ui.FensterMitTitel("Inventurliste")).OfType(Of DataGridView)().First()
-                   liste = String.Join(",", grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("ArtNr").Value))
+                   liste = Ui.BerichtArtikel("Inventurliste")
                End Sub)
 
         Assert.Empty(Ui.Dialoge)
@@ -82,8 +79,7 @@ Public Class LagerbestandTests
                                      Dim grid = form.OfAdressenlisteDataGridView
                                      grid.ClearSelection()
                                      grid.Rows(1).Selected = True
-                                     Dim doppelklick = GetType(DataGridView).GetMethod("OnRowHeaderMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic)
-                                     doppelklick.Invoke(grid, {New DataGridViewCellMouseEventArgs(-1, 1, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))})
+                                     Ui.Ausloesen(grid, "OnRowHeaderMouseDoubleClick", New DataGridViewCellMouseEventArgs(-1, 1, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)))
                                  End Sub)
 
         Dim befehl = Assert.IsType(Of IntraSellOeffneArtikelMaskeCommand)(Assert.Single(befehle))

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class LagerbuchungTests
     Inherits DatenbankTest
 
@@ -26,8 +24,7 @@ Public Class LagerbuchungTests
     Friend Shared Sub Position(form As Lagerbuchung, artikel As String, stk As String)
         Ui.Eingeben(form.ArtikelControl1, artikel)
         Tippen(form.StkTextBox, stk)
-        Dim taste = GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic)
-        taste.Invoke(form.StkTextBox, {New KeyPressEventArgs(ChrW(Keys.Enter))})
+        Ui.Ausloesen(form.StkTextBox, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Enter)))
         Ui.Pumpen()
     End Sub
 
@@ -104,17 +101,16 @@ Public Class LagerbuchungTests
                    Dim form = Oeffnen(1, 1)
                    Ui.Eingeben(form.ArtikelControl1, "BC-2")
                    ergebnisse.Add(Zeile(form).ArtNr & " " & Zeile(form).Seriennr)
-                   Dim loslassen = GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic)
                    form.ButtonPositionEinfuegen.PerformClick()
                    Tippen(form.SerienNrOriginal_TextBox, "9001")
-                   loslassen.Invoke(form.SerienNrOriginal_TextBox, {New KeyEventArgs(Keys.D1)})
+                   Ui.Ausloesen(form.SerienNrOriginal_TextBox, "OnKeyUp", New KeyEventArgs(Keys.D1))
                    ergebnisse.Add(form.ArtikelControl1.ArtNr & " " & form.cbDruckeBarcode.Checked)
-                   loslassen.Invoke(form.SerienNrOriginal_TextBox, {New KeyEventArgs(Keys.Enter)})
+                   Ui.Ausloesen(form.SerienNrOriginal_TextBox, "OnKeyUp", New KeyEventArgs(Keys.Enter))
                    ergebnisse.Add(Zeile(form).ArtNr & " " & form.ArtikelControl1.ArtNr & " " & form.cbDruckeBarcode.Checked)
                    SetVarValue(Variablen.BARCODE_SCANNER_SENDS_RUTURN, False)
                    form.ButtonPositionEinfuegen.PerformClick()
                    Tippen(form.SerienNrOriginal_TextBox, "LB00000042")
-                   loslassen.Invoke(form.SerienNrOriginal_TextBox, {New KeyEventArgs(Keys.D2)})
+                   Ui.Ausloesen(form.SerienNrOriginal_TextBox, "OnKeyUp", New KeyEventArgs(Keys.D2))
                    ergebnisse.Add(Zeile(form).ArtNr & " " & form.ArtikelControl1.ArtNr)
                End Sub)
 
@@ -145,7 +141,7 @@ Public Class LagerbuchungTests
         Ui.Run(Sub()
                    Dim form As New Lagerbuchung
                    form.Show()
-                   GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.cbDruckeBarcode, {EventArgs.Empty})
+                   Ui.Ausloesen(form.cbDruckeBarcode, "OnClick", EventArgs.Empty)
                    form.Close()
                    Dim neu As New Lagerbuchung
                    neu.Show()
