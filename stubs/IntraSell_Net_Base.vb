@@ -20,7 +20,6 @@ Namespace IntraSell_Net_Base
         Public ReadOnly ParentBindingNavigator As New BindingNavigator(True) With {.Dock = DockStyle.Fill}
         Private WithEvents SaveItem As New ToolStripButton("Speichern")
         Private ReadOnly TopPanel As New Panel With {.Dock = DockStyle.Top, .Height = 39}
-        Private bindungen As MonoBindungen
 
         Public Sub New()
             ParentBindingNavigator.Items.Add(SaveItem)
@@ -35,7 +34,7 @@ Namespace IntraSell_Net_Base
         Protected Overrides Sub OnLoad(e As EventArgs)
             MonoBindungen.OhneNeueZeile(Me)
             MyBase.OnLoad(e)
-            If ParentBindingNavigator.BindingSource IsNot Nothing Then bindungen = New MonoBindungen(Me, ParentBindingNavigator.BindingSource)
+            If ParentBindingNavigator.BindingSource IsNot Nothing Then MonoBindungen.Angleichen(Me, ParentBindingNavigator.BindingSource)
             ButtonExport.Visible = TypeOf Me Is InterfaceExportableGrid
             For Each b In {ButtonSchliessen, ButtonExport}
                 b.Anchor = AnchorStyles.Top Or AnchorStyles.Right

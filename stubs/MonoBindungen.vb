@@ -26,7 +26,12 @@ Namespace IntraSell_Net_Base
             Next
         End Sub
 
-        Friend Sub New(form As Form, source As BindingSource)
+        ''' <summary>Evens out the bindings of the form's controls to the source; the handlers keep the object.</summary>
+        Friend Shared Sub Angleichen(form As Form, source As BindingSource)
+            Dim unused As New MonoBindungen(form, source)
+        End Sub
+
+        Private Sub New(form As Form, source As BindingSource)
             Me.form = form
             Me.source = source
             For Each binding In Bindungen().Where(Function(b) b.NullValue Is Nothing)
