@@ -18,7 +18,7 @@ Namespace IntraSell_Net_Base
         Public WithEvents ButtonSchliessen As New Button With {.Text = "Schließen", .Size = New Size(90, 25)}
         Public WithEvents ButtonExport As New Button With {.Text = "Export CSV", .Size = New Size(90, 25), .Visible = False}
         Public ReadOnly ParentBindingNavigator As New BindingNavigator(True) With {.Dock = DockStyle.Fill}
-        Private WithEvents SaveItem As New ToolStripButton("Speichern")
+        Private WithEvents SaveItem As New ToolStripButton("Speichern") With {.Overflow = ToolStripItemOverflow.Never}
         Private ReadOnly TopPanel As New Panel With {.Dock = DockStyle.Top, .Height = 39}
 
         Public Sub New()
@@ -30,7 +30,8 @@ Namespace IntraSell_Net_Base
         End Sub
 
         ''' <summary>Loads the form and puts the close button, and the export button on a form with an
-        ''' exportable grid, at the top right, above the form's own controls.</summary>
+        ''' exportable grid, at the top right, above the form's own controls; the navigator gets the room
+        ''' left of them, and what does not fit goes into its overflow, "Speichern" last.</summary>
         Protected Overrides Sub OnLoad(e As EventArgs)
             MonoBindungen.OhneNeueZeile(Me)
             MyBase.OnLoad(e)
@@ -42,6 +43,7 @@ Namespace IntraSell_Net_Base
             Next
             ButtonSchliessen.Location = New Point(ClientSize.Width - ButtonSchliessen.Width - 6, 7)
             ButtonExport.Location = New Point(ButtonSchliessen.Left - ButtonExport.Width - 6, 7)
+            TopPanel.Padding = New Padding(0, 0, ClientSize.Width - If(TypeOf Me Is InterfaceExportableGrid, ButtonExport, ButtonSchliessen).Left, 0)
         End Sub
 
         Public Sub StyleForm()

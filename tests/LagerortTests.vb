@@ -3,16 +3,23 @@ Imports System.IO
 Public Class LagerortTests
     Inherits DatenbankTest
 
+    Private Shared Function SpeichernKnopf(form As AbstractForm) As ToolStripItem
+        Return form.ParentBindingNavigator.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Speichern")
+    End Function
+
     Private Shared Sub Speichern(form As AbstractForm)
-        form.ParentBindingNavigator.Items.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Speichern").PerformClick()
+        SpeichernKnopf(form).PerformClick()
     End Sub
 
     <Fact>
     Public Sub LagerorteAnlegenUmbenennenLoeschenUndWiederOeffnen()
-        Dim gespeichert As DataTable = Nothing, wiedergeoeffnet As Integer
+        Dim gespeichert As DataTable = Nothing, wiedergeoeffnet As Integer, verdeckt As Boolean = True
         Ui.Run(Sub()
                    Dim form As New Lagerort
                    form.Show()
+                   Dim knopf = SpeichernKnopf(form), flaeche = form.ParentBindingNavigator.RectangleToScreen(knopf.Bounds)
+                   verdeckt = knopf.Placement <> ToolStripItemPlacement.Main OrElse
+                       {form.ButtonSchliessen, form.ButtonExport}.Any(Function(b) b.RectangleToScreen(b.ClientRectangle).IntersectsWith(flaeche))
                    Dim grid = form.Grartikel_einheitenDataGridView
                    For Each name In {"Halle", "Keller"}
                        form.ParentBindingNavigator.AddNewItem.PerformClick()
@@ -33,6 +40,7 @@ Public Class LagerortTests
                    wiedergeoeffnet = wieder.Grartikel_einheitenDataGridView.Rows.Count
                End Sub)
 
+        Assert.False(verdeckt, "Speichern liegt unter einem Knopf oder im Überlauf")
         Assert.Empty(Ui.Dialoge)
         Assert.Equal(1, gespeichert.Rows.Count)
         Assert.Equal("Halle Nord", gespeichert.Rows(0)("LagerOrt"))
