@@ -34,6 +34,7 @@ Namespace IntraSell_Net_Base
         ''' left of them, and what does not fit goes into its overflow, "Speichern" last.</summary>
         Protected Overrides Sub OnLoad(e As EventArgs)
             MonoBindungen.OhneNeueZeile(Me)
+            MonoBindungen.ZeilenkopfDoppelklick(Me)
             MyBase.OnLoad(e)
             If ParentBindingNavigator.BindingSource IsNot Nothing Then MonoBindungen.Angleichen(Me, ParentBindingNavigator.BindingSource)
             ButtonExport.Visible = TypeOf Me Is InterfaceExportableGrid

@@ -26,6 +26,22 @@ Namespace IntraSell_Net_Base
             Next
         End Sub
 
+        ''' <summary>Under Mono a double-click on a grid's row header raises only MouseDoubleClick: here it
+        ''' also raises RowHeaderMouseDoubleClick for the row under the mouse, as on .NET.</summary>
+        Friend Shared Sub ZeilenkopfDoppelklick(form As Form)
+            Dim ausloesen = GetType(DataGridView).GetMethod("OnRowHeaderMouseDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            For Each grid In Alle(form).OfType(Of DataGridView)()
+                Dim gitter = grid
+                AddHandler grid.MouseDoubleClick,
+                    Sub(sender, e)
+                        Dim treffer = gitter.HitTest(e.X, e.Y)
+                        If treffer.Type <> DataGridViewHitTestType.RowHeader Then Exit Sub
+                        Dim zeile = gitter.GetRowDisplayRectangle(treffer.RowIndex, False)
+                        ausloesen.Invoke(gitter, {New DataGridViewCellMouseEventArgs(-1, treffer.RowIndex, e.X - zeile.X, e.Y - zeile.Y, e)})
+                    End Sub
+            Next
+        End Sub
+
         ''' <summary>Evens out the bindings of the form's controls to the source; the handlers keep the object.</summary>
         Friend Shared Sub Angleichen(form As Form, source As BindingSource)
             Dim unused As New MonoBindungen(form, source)

@@ -79,7 +79,8 @@ Public Class LagerbestandTests
                                      Dim grid = form.OfAdressenlisteDataGridView
                                      grid.ClearSelection()
                                      grid.Rows(1).Selected = True
-                                     Ui.Ausloesen(grid, "OnRowHeaderMouseDoubleClick", New DataGridViewCellMouseEventArgs(-1, 1, 5, 5, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)))
+                                     Dim zeile = grid.GetRowDisplayRectangle(1, False)
+                                     Ui.Ausloesen(grid, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, grid.RowHeadersWidth \ 2, zeile.Y + zeile.Height \ 2, 0))
                                  End Sub)
 
         Dim befehl = Assert.IsType(Of IntraSellOeffneArtikelMaskeCommand)(Assert.Single(befehle))
