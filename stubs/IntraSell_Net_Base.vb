@@ -35,6 +35,7 @@ Namespace IntraSell_Net_Base
         Protected Overrides Sub OnLoad(e As EventArgs)
             MonoBindungen.OhneNeueZeile(Me)
             MonoBindungen.ZeilenkopfDoppelklick(Me)
+            MonoBindungen.ZeilenMitCrLf(Me)
             MyBase.OnLoad(e)
             If ParentBindingNavigator.BindingSource IsNot Nothing Then MonoBindungen.Angleichen(Me, ParentBindingNavigator.BindingSource)
             ButtonExport.Visible = TypeOf Me Is InterfaceExportableGrid

@@ -42,6 +42,22 @@ Namespace IntraSell_Net_Base
             Next
         End Sub
 
+        ''' <summary>Under Mono a multiline text box separates the lines that the user types or pastes by LF
+        ''' alone: here by CR LF, as on .NET, the caret staying where it was.</summary>
+        Friend Shared Sub ZeilenMitCrLf(form As Form)
+            For Each box In Alle(form).OfType(Of TextBox)().Where(Function(b) b.Multiline)
+                Dim feld = box
+                AddHandler box.TextChanged,
+                    Sub()
+                        Dim neu = feld.Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
+                        If neu = feld.Text Then Exit Sub
+                        Dim cursor = feld.Text.Substring(0, feld.SelectionStart).Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf).Length
+                        feld.Text = neu
+                        feld.SelectionStart = cursor
+                    End Sub
+            Next
+        End Sub
+
         ''' <summary>Evens out the bindings of the form's controls to the source; the handlers keep the object.</summary>
         Friend Shared Sub Angleichen(form As Form, source As BindingSource)
             Dim unused As New MonoBindungen(form, source)

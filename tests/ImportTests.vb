@@ -37,7 +37,8 @@ Public Class ImportTests
         Ui.Run(Sub()
                    Dim buchung As Lagerbuchung = Nothing
                    Dim import = ImportOeffnen(buchung)
-                   import.TextBoxDaten.Text = "ArtNr;BelegNr;Menge;Lagerort;Lieferant" & vbCrLf & "1;7;viel;Lager1;Metro" & vbCrLf & "2;7;5;Lager1;Metro" & vbCrLf & "3;7;1"
+                   ' Lines as Mono's text box gives typed ones: separated by LF alone.
+                   import.TextBoxDaten.Text = "ArtNr;BelegNr;Menge;Lagerort;Lieferant" & vbLf & "1;7;viel;Lager1;Metro" & vbLf & "2;7;5;Lager1;Metro" & vbLf & "3;7;1"
                    import.ButtonDatenLesen.PerformClick()
                    gelesen = import.DsLagerLagerbuchung.lagerlagerbuchung.Rows.Count
                End Sub)
