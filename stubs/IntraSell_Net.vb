@@ -204,9 +204,9 @@ Namespace IntraSell_Net
 
     ''' <summary>The host renders reports; here each opens a plain window with a grid of its rows.</summary>
     Public Module ModuleReports
-        ''' <summary>The booking protocol: the movements posted from von to bis, whole days.</summary>
+        ''' <summary>The booking protocol: the saved pending bookings dated from von to bis, whole days, in their order.</summary>
         Public Sub ShowReport(von As Date, bis As Date, report As String, name As String)
-            ZeigeListe(name, ReadTable(Command("select * from lager where Datum >= @p0 and Datum < @p1 order by Id", von.Date, bis.Date.AddDays(1))))
+            ZeigeListe(name, ReadTable(Command("select * from lagerlagerbuchung where Datum >= @p0 and Datum < @p1 order by Id", von.Date, bis.Date.AddDays(1))))
         End Sub
 
         ''' <summary>The inventory list: the stock rows that match the filter.</summary>

@@ -72,18 +72,20 @@ Public Class BuchenTests
     End Sub
 
     <Fact>
-    Public Sub ProtokollZeigtDieHeuteGebuchtenBewegungen()
-        Db.Exec("insert into lager (Vorgangstyp, Vorgangsnummer, Datum, ArtNr, Stk) values ('LE', 1, now(), 1, 4), ('LE', 2, now() - interval 1 day, 2, 6)")
-        Db.Exec("insert into lagerlagerbuchung (Vorgangstyp, Vorgangsnummer, Datum, ArtNr, Stk) values ('LE', 3, now(), 1, 1)")
+    Public Sub ProtokollZeigtDieHeuteGespeichertenBuchungen()
+        Db.Exec("insert into lager (Vorgangstyp, Vorgangsnummer, Datum, ArtNr, Stk) values ('LE', 1, now(), 2, 4)")
         Dim artikel As String = Nothing
         Ui.Run(Sub()
-                   Dim form As New Lagerbuchung
-                   form.Show()
+                   Dim form = LagerbuchungTests.Oeffnen(1, 1)
+                   LagerbuchungTests.Position(form, "1", "3")
+                   LagerbuchungTests.Position(form, "2", "5")
+                   LagerbuchungTests.Speichern(form)
+                   Db.Exec("insert into lagerlagerbuchung (Vorgangstyp, Vorgangsnummer, Datum, ArtNr, Stk) values ('LE', 2, now() - interval 1 day, 1, 6)")
                    form.ProtokollButton.PerformClick()
                    artikel = Ui.BerichtArtikel("ShowReportLagerBuchungsprotokoll")
                End Sub)
 
         Assert.Empty(Ui.Dialoge)
-        Assert.Equal("1", artikel)
+        Assert.Equal("1,2", artikel)
     End Sub
 End Class
