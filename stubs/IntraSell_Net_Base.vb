@@ -31,7 +31,7 @@ Namespace IntraSell_Net_Base
 
         ''' <summary>Loads the form and puts the close button, and the export button on a form with an
         ''' exportable grid, at the top right, above the form's own controls; the navigator gets the room
-        ''' left of them, and what does not fit goes into its overflow, "Speichern" last.</summary>
+        ''' left of them, and what does not fit goes into its overflow, "Speichern" staying in view.</summary>
         Protected Overrides Sub OnLoad(e As EventArgs)
             MonoBindungen.OhneNeueZeile(Me)
             MonoBindungen.ZeilenkopfDoppelklick(Me)

@@ -30,9 +30,8 @@ Namespace IntraSell_Net_Base
         ''' also raises RowHeaderMouseDoubleClick for the row under the mouse, as on .NET.</summary>
         Friend Shared Sub ZeilenkopfDoppelklick(form As Form)
             Dim ausloesen = GetType(DataGridView).GetMethod("OnRowHeaderMouseDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-            For Each grid In Alle(form).OfType(Of DataGridView)()
-                Dim gitter = grid
-                AddHandler grid.MouseDoubleClick,
+            For Each gitter In Alle(form).OfType(Of DataGridView)()
+                AddHandler gitter.MouseDoubleClick,
                     Sub(sender, e)
                         Dim treffer = gitter.HitTest(e.X, e.Y)
                         If treffer.Type <> DataGridViewHitTestType.RowHeader Then Exit Sub
@@ -45,14 +44,13 @@ Namespace IntraSell_Net_Base
         ''' <summary>Under Mono a multiline text box separates the lines that the user types or pastes by LF
         ''' alone: here by CR LF, as on .NET, the caret staying where it was.</summary>
         Friend Shared Sub ZeilenMitCrLf(form As Form)
-            For Each box In Alle(form).OfType(Of TextBox)().Where(Function(b) b.Multiline)
-                Dim feld = box
-                AddHandler box.TextChanged,
+            Dim mitCrLf = Function(text As String) text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
+            For Each feld In Alle(form).OfType(Of TextBox)().Where(Function(b) b.Multiline)
+                AddHandler feld.TextChanged,
                     Sub()
-                        Dim neu = feld.Text.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
-                        If neu = feld.Text Then Exit Sub
-                        Dim cursor = feld.Text.Substring(0, feld.SelectionStart).Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf).Length
-                        feld.Text = neu
+                        If mitCrLf(feld.Text) = feld.Text Then Exit Sub
+                        Dim cursor = mitCrLf(feld.Text.Substring(0, feld.SelectionStart)).Length
+                        feld.Text = mitCrLf(feld.Text)
                         feld.SelectionStart = cursor
                     End Sub
             Next
