@@ -77,11 +77,11 @@ Public Class Lagerbestand : Implements IntraSell_Net.InterfaceExportableGrid
             End If
 
             If Me.PreisVonTextBox.Text.Length > 0 And IsNumeric(Me.PreisVonTextBox.Text) Then
-                whereClause &= " and PreisATS >= " & Me.PreisVonTextBox.Text
+                whereClause &= " and PreisATS >= " & CDbl(Me.PreisVonTextBox.Text).ToString(Globalization.CultureInfo.InvariantCulture)
             End If
 
             If Me.PreisBisTextBox.Text.Length > 0 And IsNumeric(Me.PreisBisTextBox.Text) Then
-                whereClause &= " and PreisATS <= " & Me.PreisBisTextBox.Text
+                whereClause &= " and PreisATS <= " & CDbl(Me.PreisBisTextBox.Text).ToString(Globalization.CultureInfo.InvariantCulture)
             End If
 
             ' Indeterminate means this flag is not filtered.

@@ -272,7 +272,7 @@ Public Class Lagerbuchung
 
             ' Only a Boolean True in Seriennummer forces barcode generation. The check is skipped
             ' when printing is already on.
-            If TypeOf (temp2) Is Boolean And temp2 Then
+            If TypeOf (temp2) Is Boolean AndAlso temp2 Then
                 MsgBox("ArtNr '" & r.ArtNr & "' benötigt eine Seriennummer. " & vbCr &
                        " Bitte Lieferant auswählen." & vbCr &
                        " Das Programm wird Barcodes generieren.", vbInformation)
@@ -314,15 +314,17 @@ Public Class Lagerbuchung
                 ' posting started.
                 Dim Vorgaenge As DataTable = OpenRecordsetInMemory(sql)
                 Dim msgV As String = Nothing
+                ' Kept before the reload below, which restores the stored default of the check box.
+                Dim druckeBarcode As Boolean = cbDruckeBarcode.Checked
 
-                Buchen(cbDruckeBarcode.Checked, msgV)
+                Buchen(druckeBarcode, msgV)
 
-                UserMessagePopUp(Messages.Generell_fertig, msgV, MsgBoxStyle.OkCancel, Nothing)
+                UserMessagePopUp(Messages.Generell_fertig, msgV, MsgBoxStyle.Information, Nothing)
 
                 ' Reloads the pending lines and button states after posting.
                 Lagerbuchung_Load(Nothing, Nothing)
 
-                If cbDruckeBarcode.Checked Then
+                If druckeBarcode Then
 
                     ' One print command per distinct type and number pair, and only when barcode
                     ' printing is checked.
@@ -419,7 +421,7 @@ Public Class Lagerbuchung
         Try
 
 
-            Dim r As dsLager.lagerlagerbuchungRow = LagerlagerbuchungBindingSource.Current.row
+            Dim r As dsLager.lagerlagerbuchungRow = LagerlagerbuchungBindingSource.Current?.row
 
             If r Is Nothing Then Exit Sub
 

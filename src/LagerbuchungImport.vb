@@ -144,7 +144,7 @@ Public Class LagerbuchungImport
             Dim Rueckmeldung As String = Nothing
             Buchen(False, Rueckmeldung)
 
-            UserMessagePopUp(Messages.Generell_fertig, Rueckmeldung, MsgBoxStyle.OkCancel, Nothing)
+            UserMessagePopUp(Messages.Generell_fertig, Rueckmeldung, MsgBoxStyle.Information, Nothing)
             LoadData()
         Catch ex As Exception
             HandleAppError(ex, Nothing, False)

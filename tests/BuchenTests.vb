@@ -52,6 +52,7 @@ Public Class BuchenTests
     Public Sub MitBarcodesErhaltenZeilenOhneSeriennummerEineUndJederVorgangWirdGedruckt()
         Db.Exec("insert into lagerlagerbuchung (Vorgangstyp, Vorgangsnummer, Datum, Seriennr, ArtNr, Stk, LagerOrt) values " &
                 "('LE', 5, now(), null, 2, 2, 1), ('LA', 9, now(), '', 2, 1, 1), ('LE', 5, now(), 'X1', 1, 1, 1)")
+        SetVarValue("LAGER_BARCODES_DRUCKEN", False)
         ModuleCommandListener.Init()
         Dim befehle = Ui.Befehle(Sub()
                                      Dim form As New Lagerbuchung

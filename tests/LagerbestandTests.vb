@@ -34,12 +34,14 @@ Public Class LagerbestandTests
                    form.ArtikelKategorieControl1.ArtKatNrComboBox.SelectedValue = 0
                    form.PreisVonTextBox.Text = "10" : form.PreisBisTextBox.Text = "30" : filtern("Preis")
                    form.PreisBisTextBox.Text = "9" : filtern("Preis bis 9")
+                   Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-AT")
+                   form.PreisVonTextBox.Text = "8,5" : form.PreisBisTextBox.Text = "20,5" : filtern("Preis mit Komma")
                    form.PreisVonTextBox.Text = "" : form.PreisBisTextBox.Text = "" : filtern("leer")
                End Sub)
 
         Assert.Empty(Ui.Dialoge)
         Assert.Equal({"leer:1,2", "Lagerort:2", "ArtNr:1", "900:1,2", "Brett:2", "Schlosser:1", "gehob:2",
-                      "Kategorie:2", "Preis:1", "Preis bis 9:", "leer:1,2"}, ergebnisse)
+                      "Kategorie:2", "Preis:1", "Preis bis 9:", "Preis mit Komma:1", "leer:1,2"}, ergebnisse)
         Assert.Equal({"Halle", "Keller"}, zeilen.Select(Function(r) r("LagerOrt")))
         Assert.Equal({5.0, 7.0}, zeilen.Select(Function(r) CDbl(r("LagerBestand"))))
         Assert.Equal({0.0, 2.0}, zeilen.Select(Function(r) CDbl(r("LagerKosten"))))
