@@ -126,11 +126,11 @@ Public Class Lagerbestand : Implements IntraSell_Net.InterfaceExportableGrid
             ' Cells(0) is the ArtNr column by collection index, so it stays correct when the user
             ' reorders columns. If no row is selected, SelectedRows(0) throws and the error goes
             ' to HandleAppError.
-            Dim artikelnnr As Object = Me.OfAdressenlisteDataGridView.SelectedRows(0).Cells(0).Value
+            Dim artNr As Object = Me.OfAdressenlisteDataGridView.SelectedRows(0).Cells(0).Value
 
             Dim _command As New IntraSellOeffneArtikelMaskeCommand
             _command.command = IntraSellCommands.oeffneArtikelStammdaten
-            _command.ArtNr = CInt(artikelnnr)
+            _command.ArtNr = CInt(artNr)
 
             RequestCommandDirekt(_command)
         Catch ex As Exception

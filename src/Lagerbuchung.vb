@@ -262,17 +262,17 @@ Public Class Lagerbuchung
         r.LieferantNr = CInt(letzterLieferant)
 
 
-        Dim temp As Object
+        Dim barcode As Object
 
         If Not cbDruckeBarcode.Checked Then
 
             Dim cmd As New MySqlCommand("select Seriennummer from grArtikel where ArtNr=@ArtNr")
             cmd.Parameters.AddWithValue("ArtNr", r.ArtNr)
-            Dim temp2 As Object = FirstRow(cmd)
+            Dim seriennummerPflicht As Object = FirstRow(cmd)
 
             ' Only a Boolean True in Seriennummer forces barcode generation. The check is skipped
             ' when printing is already on.
-            If TypeOf (temp2) Is Boolean AndAlso temp2 Then
+            If TypeOf (seriennummerPflicht) Is Boolean AndAlso seriennummerPflicht Then
                 MsgBox("ArtNr '" & r.ArtNr & "' benötigt eine Seriennummer. " & vbCr &
                        " Bitte Lieferant auswählen." & vbCr &
                        " Das Programm wird Barcodes generieren.", vbInformation)
@@ -286,15 +286,15 @@ Public Class Lagerbuchung
 
         Dim sql As String = "select barcode from grArtikel where artnr=" & r.ArtNr
 
-        temp = FirstRow(sql)
+        barcode = FirstRow(sql)
 
         ' An article without a barcode leaves the line's Seriennr unchanged and clears only the
         ' text box.
-        If IsDBNull(temp) Then
+        If IsDBNull(barcode) Then
             SerienNrOriginal_TextBox.Text = ""
         Else
 
-            r.Seriennr = temp
+            r.Seriennr = barcode
             SerienNrOriginal_TextBox.Text = r.Seriennr
 
         End If
@@ -425,11 +425,11 @@ Public Class Lagerbuchung
 
             If r Is Nothing Then Exit Sub
 
-            Dim p1 As String = CType(sender, TextBox).Text
+            Dim netto As String = CType(sender, TextBox).Text
             ' An empty field is ignored, so clearing it keeps the previous weights.
-            If p1 = "" Then Exit Sub
+            If netto = "" Then Exit Sub
 
-            r.GewichtNetto = p1
+            r.GewichtNetto = netto
 
             ' Tara follows from Brutto minus Netto, e.g. Brutto 12.5 and Netto 10 give Tara 2.5.
             ' Changing Brutto does not recalculate.
