@@ -277,7 +277,7 @@ Public Class Lagerbuchung
                        " Bitte Lieferant auswählen." & vbCr &
                        " Das Programm wird Barcodes generieren.", vbInformation)
 
-                ' Same as above: not saved by cbDruckeBarcode_Click.
+                ' As in SerienNrOriginal_TextBox_KeyUp: not saved by cbDruckeBarcode_Click.
                 cbDruckeBarcode.Checked = True
 
 
@@ -349,14 +349,14 @@ Public Class Lagerbuchung
         End Try
 
     End Sub
-    Private Sub SerienNrOriginal_TextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SerienNrOriginal_TextBox.KeyUp
+    Private Sub SerienNrOriginal_TextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SerienNrOriginal_TextBox.KeyUp
         Try
 
-            Dim GetReturn As Boolean = VarValue_Default(Variablen.BARCODE_SCANNER_SENDS_RUTURN, True)
+            Dim scannerSendetReturn As Boolean = VarValue_Default(Variablen.BARCODE_SCANNER_SENDS_RUTURN, True)
 
             ' When the scanner sends no Return, every key release triggers a lookup. Otherwise
-            ' only Enter (key 13) does.
-            If Not GetReturn Or e.KeyValue = 13 Then
+            ' only Enter does.
+            If Not scannerSendetReturn Or e.KeyValue = Keys.Enter Then
 
                 ' Setting Checked in code raises no Click, so this switch is not saved as the
                 ' stored default.

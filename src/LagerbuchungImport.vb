@@ -11,7 +11,7 @@ Public Class LagerbuchungImport
 
 
 
-    Private Sub FormImportArtikel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub LagerbuchungImport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             intrasell.Init(FunctionsDB.GetConnString())

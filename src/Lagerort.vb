@@ -10,7 +10,7 @@ Public Class Lagerort : Inherits AbstractForm : Implements InterfaceExportableGr
     IntraSell_Net_Base.FunctionsDataGrid.ExportDGToCSV(Grartikel_einheitenDataGridView, Nothing, Nothing, False)
   End Sub
 
-  Private Sub Grartikel_einheitenBindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Save
+  Private Sub BindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Save
     Try
       Validate()
       ' Commits the cell still being edited into the DataSet; without this, Update misses the last
@@ -22,7 +22,7 @@ Public Class Lagerort : Inherits AbstractForm : Implements InterfaceExportableGr
     End Try
   End Sub
 
-  Private Sub Einheiten_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub Lagerort_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Try
       ' ClearBeforeFill is set, so reloading replaces the rows instead of appending to them.
       Grartikel_lagerortTableAdapter.Fill(DsLager._grartikel_lagerort)

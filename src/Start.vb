@@ -31,7 +31,7 @@ Public Class Start
 
     End Sub
 
-    Private Sub FormImportArtikel_Verlassen() Handles MyBase.Verlassen
+    Private Sub Form_Verlassen() Handles MyBase.Verlassen
         Me.Close()
     End Sub
 
