@@ -189,13 +189,13 @@ Public Class Lagerbuchung
                      r.Vorgangstyp = bewegungsArt
                        Select r
 
-        Dim x As dsLager.lagerlagerbuchungRow = q.LastOrDefault
+        Dim letzteBuchung As dsLager.lagerlagerbuchungRow = q.LastOrDefault
 
-        If Not x Is Nothing Then
+        If Not letzteBuchung Is Nothing Then
 
             ' Side effect: shows the reused type in the header text box.
-            Vorgangtyp_TextBox.Text = x.Vorgangstyp
-            Return x.Vorgangsnummer
+            Vorgangtyp_TextBox.Text = letzteBuchung.Vorgangstyp
+            Return letzteBuchung.Vorgangsnummer
         End If
 
         Return intrasell.vorgang.GetNewVorgangNummer(bewegungsArt, -1)
@@ -362,8 +362,7 @@ Public Class Lagerbuchung
                 ' stored default.
                 cbDruckeBarcode.Checked = True
 
-                Dim txt As Object = sender.Text
-                Dim ArtNr As Object = GetArtNrNachSeriennummer(txt)
+                Dim ArtNr As Object = GetArtNrNachSeriennummer(sender.Text)
 
                 If ArtNr <> "" Then
 

@@ -16,8 +16,7 @@ Public Class LagerbuchungImport
         Try
             intrasell.Init(FunctionsDB.GetConnString())
 
-            Dim path As String = System.IO.Path.GetDirectoryName(System.Windows.Forms.Application.ExecutablePath) & "\"
-            appPath = path
+            appPath = System.IO.Path.GetDirectoryName(System.Windows.Forms.Application.ExecutablePath) & "\"
             'eigenes Dataset laden
             ds = DsLagerLagerbuchung
             ParentBindingNavigator.BindingSource = LagerLagerbuchungBindingSource
